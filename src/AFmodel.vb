@@ -1,0 +1,60 @@
+Public Class AFmodel
+    Private Sub AModel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        ' First load picks index 0 with Forminit raised, so the change handler skips; CBfreq is
+        ' filled once here instead.
+        If CBmodel.SelectedIndex = -1 Then
+            Forminit = True
+            CBmodel.SelectedIndex = 0
+            Call CBfreq_Updata(CBmodel.SelectedIndex)
+            Forminit = False
+        Else
+            Call CBfreq_Updata(CBmodel.SelectedIndex)
+        End If
+        Dim Z As Boolean
+        Z = OkButton.Focus
+    End Sub
+
+    Private Sub CBmodel_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBmodel.SelectedIndexChanged
+        If Forminit Then Exit Sub
+        FreqBand = CBmodel.SelectedIndex
+        Call CBfreq_Updata(FreqBand)
+    End Sub
+
+    Private Sub CBfreq_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBfreq.SelectedIndexChanged
+        If Forminit Then Exit Sub
+        BandP = CBfreq.SelectedIndex
+
+    End Sub
+
+    ''' <summary>
+    ''' K other than UHF or VHF leaves CBfreq unchanged.
+    ''' </summary>
+    Public Sub CBfreq_Updata(K As Integer)
+
+        Select Case K
+            Case FreqBandSeries.UHF
+                FreqUHF()
+            Case FreqBandSeries.VHF
+                PopulateVhfFrequencies()
+        End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' Change handlers already wrote FreqBand and BandP; OK and Cancel both just close.
+    ''' </summary>
+    Private Sub BNok_Click(sender As Object, e As EventArgs) Handles OkButton.Click
+        Me.Close()
+    End Sub
+
+    Private Sub BNcancel_Click(sender As Object, e As EventArgs) Handles BNcancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub AFmodel_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.F4 Then
+            Me.Close()
+        End If
+    End Sub
+End Class
