@@ -26,8 +26,8 @@ Public Class AFcom
         If L = -1 Then Exit Sub
         Try
             S = COMSelect.Text
-            A.SerialPort1.PortName = COMSelect.Text
-            A.TSS4.Text = COMSelect.Text
+            MainForm.SerialPort1.PortName = COMSelect.Text
+            MainForm.StatusLabel4.Text = COMSelect.Text
             ' Drops the first three characters, e.g. "COM12" gives "12". Text shorter than three
             ' characters throws, and the empty Catch leaves the dialog open.
             SaveCompotr = Mid(S, 4, Len(S) - 3)
@@ -50,7 +50,7 @@ Public Class AFcom
         Reselect = COMSelect.Items.Count
         If Reselect > 0 Then
             For i = 0 To Reselect - 1
-                If A.TSS4.Text = COMSelect.Items(i).ToString Then
+                If MainForm.StatusLabel4.Text = COMSelect.Items(i).ToString Then
                     Forminit = True
                     Try
                         COMSelect.SelectedIndex = i

@@ -14,10 +14,10 @@ Module B_FormLoad
         TDT1 = TDT1 & ".txt"
         RunMessFilename = "\RunMess" & TDT1
 
-        A.Text = ProgName
+        MainForm.Text = ProgName
 
         If Debug = True Then AFdebug.Show()
-        A.Timer1.Enabled = True
+        MainForm.Timer1.Enabled = True
         Dim Z%, i%
         For Z = 0 To 2000
             DAT(Z) = ""

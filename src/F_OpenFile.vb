@@ -7,7 +7,7 @@ Module F_OpenFile
     Public WD(100, 1000) As Byte
     Public Sub File_Opena()
         Dim Spath$
-        With A.OFD
+        With MainForm.OFD
             .FileName = ""
             If PathLoad <> "" Then
                 .InitialDirectory = PathLoad

@@ -51,7 +51,7 @@ Module M_Setting_LangChanged
             AFmodel.LBmodel.Text = LocalizedStrings(1327, t)
             AFmodel.LBFreq.Text = LocalizedStrings(1328, t)
             ' Ids 1001 and 1002 are the OK and Cancel texts shared by every dialog.
-            AFmodel.BNok.Text = LocalizedStrings(1001, t)
+            AFmodel.OkButton.Text = LocalizedStrings(1001, t)
             AFmodel.BNcancel.Text = LocalizedStrings(1002, t)
             .ComportMenuItem1.Text = LocalizedStrings(1113, t)
             AFcom.Text = LocalizedStrings(1211, t)
@@ -109,9 +109,9 @@ Module M_Setting_LangChanged
         End With
 
         ' This title is cleared rather than localized.
-        AFRW.Text = ""
-        AFRW.BNok.Text = LocalizedStrings(1001, t)
-        AFRW.BNcancel.Text = LocalizedStrings(1002, t)
+        ReadWriteForm.Text = ""
+        ReadWriteForm.BNok.Text = LocalizedStrings(1001, t)
+        ReadWriteForm.BNcancel.Text = LocalizedStrings(1002, t)
         With AFCHedit
             .LBCHNO.Text = LocalizedStrings(1008, t)          ' "CH"    'CHNO
             .Label1.Text = LocalizedStrings(1009, t)          '"Name"  'CHname

@@ -1,8 +1,8 @@
 Module RW2_write
 
     Public Sub WriteWT() '将字库写入产品
-        AFRW.Text = LangStr(1133) '写入RAM
-        AFRW.ShowDialog()
+        ReadWriteForm.Text = LangStr(1133) '写入RAM
+        ReadWriteForm.ShowDialog()
     End Sub
 
     Public Function WriteFromWT() As Boolean
@@ -13,15 +13,15 @@ Module RW2_write
                 WD(ii, i) = &HFF
             Next
         Next
-        AFRW.PG.Maximum = PGmaxRead
-        AFRW.PG.Value = 0
+        ReadWriteForm.PG.Maximum = PGmaxRead
+        ReadWriteForm.PG.Value = 0
         Runcode = True
         Runcode = RW_Connect.Connect() '连接产品
         If RunNG = 0 Then
             RunNG = Not WriteWTdata(True)
             If RunNG Then GoTo aaa
             If Runcode Then
-                AFRW.PG.Value = AFRW.PG.Maximum
+                ReadWriteForm.PG.Value = ReadWriteForm.PG.Maximum
                 Runcode = RW_Connect.Disconnect() '挂断产品连接
                 ' Lets the progress bar repaint at full before the modal message box blocks.
                 System.Windows.Forms.Application.DoEvents()
@@ -59,7 +59,7 @@ aaa:
                 End If
                 If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
                 ' One progress step per block, added to the three steps taken by Connect.
-                AFRW.PG.Value += 1
+                ReadWriteForm.PG.Value += 1
             Catch ex As Exception
                 Runcode = False
             End Try
@@ -74,8 +74,8 @@ Module RW2_read
 
     Public ReadDelay As Integer
     Public Sub ReadWT() '从产品读出配置
-        AFRW.Text = LangStr(1132) '读出RAM
-        AFRW.ShowDialog()
+        ReadWriteForm.Text = LangStr(1132) '读出RAM
+        ReadWriteForm.ShowDialog()
     End Sub
 
     Public Sub Readclick()
@@ -90,14 +90,14 @@ Module RW2_read
     End Sub
 
     Public Function ReadFromWT() As Boolean
-        AFRW.PG.Maximum = PGmaxRead
-        AFRW.PG.Value = 0
+        ReadWriteForm.PG.Maximum = PGmaxRead
+        ReadWriteForm.PG.Value = 0
         Runcode = True
         Runcode = RW_Connect.Connect() '连接产品
         If RunNG = 0 Then
             RunNG = Not ReadWTdata(True)
             If Runcode Then
-                AFRW.PG.Value = AFRW.PG.Maximum
+                ReadWriteForm.PG.Value = ReadWriteForm.PG.Maximum
                 ' Disconnect always returns True, so Runcode is True from here on.
                 Runcode = RW_Connect.Disconnect() '挂断产品连接
                 System.Windows.Forms.Application.DoEvents()
@@ -137,7 +137,7 @@ Module RW2_read
                     WD(j, jj) = ReceivedBytes(j)
                 Next
                 If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
-                AFRW.PG.Value += 1
+                ReadWriteForm.PG.Value += 1
                 ' Each block is acknowledged with 06 and must get 06 back before the next request
                 ' is sent.
                 Runcode = SC_Send.SCsend1(AckCommand, 1, 10, 50, 1, "06")
@@ -161,25 +161,25 @@ Module RW_Connect
 
     Public Function Connect() As Boolean
         If Not COMopen(True) Then '打开串口
-            AppendStatusLine(False, "端口" & A.TSS4.Text & " 通讯失败!", 0, DebugFilesave) '测试通讯失败
+            AppendStatusLine(False, "端口" & MainForm.StatusLabel4.Text & " 通讯失败!", 0, DebugFilesave) '测试通讯失败
             Return False
         Else
-            AppendStatusLine(True, A.TSS4.Text & " 已开启", 0, DebugFilesave) '测试通讯成功
+            AppendStatusLine(True, MainForm.StatusLabel4.Text & " 已开启", 0, DebugFilesave) '测试通讯成功
             Dim WTRT As Long = 200
             Try
                 ' The order is: handshake frame expecting 06, then 02 expecting 8 bytes of model
                 ' information, then 06 expecting 06. Each success advances the progress bar once.
                 If Not SC_Send.SCsend1(SC_Command.HandshakeCommand, SC_Command.HandshakeCommandLength, WTRT, 300, 1, "06") Then Runss = "握手命令失败 " & SC_Send.ReceivedText : GoTo aaa
                 AppendStatusLine(True, "握手 >> " & SC_Send.SentText & "  << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
-                AFRW.PG.Value += 1
+                ReadWriteForm.PG.Value += 1
                 If Not SC_Send.SCsend1(SC_Command.StartCommand, 1, WTRT, 100, 8, "") Then Runss = "02 返回失败" & SC_Send.ReceivedText : GoTo aaa
                 AppendStatusLine(True, "02   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
-                AFRW.PG.Value += 1
+                ReadWriteForm.PG.Value += 1
                 ModelInfomation = SC_Send.ReceivedText
                 ModeType = SC_Send.ReceivedBytes(5)
                 If Not SC_Send.SCsend1(SC_Command.AckCommand, 1, WTRT, 100, 1, "06") Then Runss = "06 返回失败 " & SC_Send.ReceivedText : GoTo aaa
                 AppendStatusLine(True, "06   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
-                AFRW.PG.Value += 1
+                ReadWriteForm.PG.Value += 1
             Catch ex As Exception
                 Runcode = False
             End Try
@@ -233,7 +233,7 @@ Module RW_SendStart
         TXbb(0) = WriteBuf(2, 0)
         TXbbb(0) = WriteBuf(3, 0)
         TXbbbb(0) = WriteBuf(4, 0)
-        With A.SerialPort1
+        With MainForm.SerialPort1
             ' Both buffers are cleared before each single-byte command so that stale bytes are not
             ' counted toward the expected reply length.
             .DiscardOutBuffer()
@@ -251,7 +251,7 @@ Module RW_SendStart
                 ReceivedCount = .BytesToRead
                 RRW = Nothing
                 ReDim RRW(ReceivedCount - 1)
-                A.SerialPort1.Read(RRW, 0, ReceivedCount)
+                MainForm.SerialPort1.Read(RRW, 0, ReceivedCount)
                 ' Values not listed leave BandP unchanged.
                 Select Case RRW(5)
                     Case &HF4
@@ -276,7 +276,7 @@ Module RW_SendStart
                 Else
                     RRW = Nothing
                     ReDim RRW(ReceivedCount - 1)
-                    A.SerialPort1.Read(RRW, 0, ReceivedCount)
+                    MainForm.SerialPort1.Read(RRW, 0, ReceivedCount)
                     ii = UBound(RRW)
                     If RRW(0) = 6 Then SendStart = True Else SendStart = False : GoTo aaa
                     Try
@@ -294,7 +294,7 @@ Module RW_SendStart
                         .Read(RRW, 0, ReceivedCount)
                         Dim Bios_Password As String = ""
                         For ii = 0 To UBound(RRW)
-                            Bios_Password = Replace(Bios_Password & MCodeREAD(RRW(ii)), " ", "")
+                            Bios_Password = Replace(Bios_Password & FormatHexByte(RRW(ii)), " ", "")
                         Next ii
                     Catch
                         SendStart = False

@@ -10,7 +10,7 @@ Public Class ReadWriteForm
     Private Sub ReadWriteForm_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ' StartPosition is Manual, so the form is placed 100 pixels right of and below the main
         ' form each time it is activated.
-        Me.Location = New Point(A.Location.X + 100, A.Location.Y + 100)
+        Me.Location = New Point(MainForm.Location.X + 100, MainForm.Location.Y + 100)
         BNok.Enabled = True
         BNcancel.Enabled = True
         PG.Value = 0

@@ -1,0 +1,3 @@
+Public Class AFCH
+
+End Class

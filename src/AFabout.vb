@@ -1,0 +1,3 @@
+Public Class AFabout
+
+End Class

@@ -1,0 +1,3 @@
+Public Class AFfunction
+
+End Class

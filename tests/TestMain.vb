@@ -1,0 +1,60 @@
+''' <summary>
+''' Runs every Public Sub of the modules whose names end in Tests, one at a time on this STA
+''' thread, after the program's main window has started as it does for a user.
+''' </summary>
+Module TestMain
+    Public Failed As New List(Of String)
+
+    <STAThread()>
+    Function Main(Args() As String) As Integer
+        MainForm.Show()
+        Application.DoEvents()
+        Dim Passed As Integer, Count As Integer
+        For Each T As Type In GetType(TestMain).Assembly.GetTypes()
+            If Not T.Name.EndsWith("Tests") Then Continue For
+            For Each M In T.GetMethods(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+                If Args.Length > 0 AndAlso Not M.Name.Contains(Args(0)) Then Continue For
+                Count += 1
+                Try
+                    M.Invoke(Nothing, Nothing)
+                    Passed += 1
+                    Console.WriteLine("PASS " & T.Name & "." & M.Name)
+                Catch ex As Exception
+                    Dim E As Exception = If(ex.InnerException, ex)
+                    Console.WriteLine("FAIL " & T.Name & "." & M.Name & ": " & E.Message)
+                    Console.WriteLine(E.StackTrace)
+                End Try
+            Next
+        Next
+        Console.WriteLine(Passed & " passed, " & (Count - Passed) & " failed")
+        Return If(Count = Passed, 0, 1)
+    End Function
+
+    Sub Check(Ok As Boolean, What As String)
+        If Not Ok Then Throw New Exception(What)
+    End Sub
+
+    Sub Same(Expected As Object, Actual As Object, What As String)
+        If Not Object.Equals(CStr(Expected), CStr(Actual)) Then
+            Throw New Exception(What & ": expected <" & CStr(Expected) & ">, got <" & CStr(Actual) & ">")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The text that key K has in the data file Name (English.dat or Chinese.dat).
+    ''' </summary>
+    Function TextOf(Name As String, K As Integer) As String
+        For Each L In IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, Name))
+            If L.StartsWith(K & "=") Then Return L.Substring(5)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The channel's RX frequency as the four BCD bytes of a .dat line give it, low byte first.
+    ''' </summary>
+    Function DatFrequency(Line As String, FirstByte As Integer) As Double
+        Dim B() As String = Line.Trim().Split(" "c)
+        Return CDbl(B(FirstByte + 3) & B(FirstByte + 2) & B(FirstByte + 1) & B(FirstByte)) / 100000
+    End Function
+End Module
