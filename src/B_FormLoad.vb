@@ -40,6 +40,7 @@ Module B_FormLoad
 
         ' OBJ_init reads LanguageIndex, so anything that sets it must run before OBJ_init.
         Language_set1()        '//現用語言
+        UART_Init()
         CommandLoad()         '//從DAT讀取命令
 
         SelectIni()    '//讀取Setting.ini

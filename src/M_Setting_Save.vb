@@ -1,6 +1,6 @@
 Module M_Setting_Save
     ''' <summary>
-    ''' Writes SettingLines 0 to FileLong with the original spacing and case, replacing only the
+    ''' Writes the FileLong lines of SettingLines with the original spacing and case, replacing only the
     ''' language and comport lines. Opening the writer truncates the file.
     ''' </summary>
     Sub Setting_save()
@@ -12,7 +12,7 @@ Module M_Setting_Save
             SettingLines(0) = "Language = English"    ' 文字
         End If
         SettingLines(1) = "Comport = " & SaveCompotr
-        For i As Integer = 0 To FileLong
+        For i As Integer = 0 To FileLong - 1
             outFile.WriteLine(SettingLines(i))
             outFile.Flush()
         Next

@@ -36,6 +36,7 @@ Module MMsgBox
                 B.Visible = True
                 X += 100
             Next
+            .StartPosition = FormStartPosition.CenterScreen
             MsgKey = K
             .ShowDialog()
         End With

@@ -58,3 +58,43 @@ Module TestMain
         Return CDbl(B(FirstByte + 3) & B(FirstByte + 2) & B(FirstByte + 1) & B(FirstByte)) / 100000
     End Function
 End Module
+
+Module Answers
+    Public Shown As String    'what the answered box said
+
+    ''' <summary>
+    ''' Once the form that Find returns is visible, keeps its text and runs Act on it. The modal
+    ''' loop of the box keeps the timer ticking.
+    ''' </summary>
+    Sub WhenShown(Find As Func(Of Form), Act As Action(Of Form))
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               Dim F As Form = Find()
+                               If F Is Nothing OrElse Not F.Visible Then Exit Sub
+                               T.Stop()
+                               Act(F)
+                           End Sub
+        T.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next AFMsg with the button that Pick names.
+    ''' </summary>
+    Sub AnswerMsg(Pick As Func(Of Button))
+        WhenShown(Function() AFMsg, Sub(F)
+                                        Shown = AFMsg.Label1.Text
+                                        Pick().PerformClick()
+                                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Closes the next MsgBox (Mono's MessageBoxForm) and keeps its message.
+    ''' </summary>
+    Sub AnswerMsgBox()
+        WhenShown(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(F) F.GetType().Name = "MessageBoxForm"),
+                  Sub(F)
+                      Shown = CStr(F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+                      F.Close()
+                  End Sub)
+    End Sub
+End Module
