@@ -43,8 +43,9 @@ Public Class AFCHedit
                 Else
                     CBTXpower.SelectedIndex = 1
                 End If                                                  'tx power
-                CBdecode.SelectedIndex = CtcssValueAt(4, P)             'Decode inite
-                CBencode.SelectedIndex = CtcssValueAt(5, P)             'encode inite
+                UPCHno.Value = P + 1
+                CBdecode.SelectedIndex = CtcssValueAt(4, (P + 1) * 2)   'Decode inite
+                CBencode.SelectedIndex = CtcssValueAt(6, (P + 1) * 2)   'encode inite
                 Dim LS1 As String = AFCH.DGV(6, P).Value
                 If AFCH.DGV(6, P).Value = C3_Setting.LocalizedStrings(1411, C3_Setting.LanguageIndex) Then
                     CBwn.SelectedIndex = 0
@@ -155,7 +156,7 @@ Public Class AFCHedit
                 i = UPCHno.Value - 1
                 ' Defaults are written only when the row had no RX frequency, so settings of an
                 ' existing channel are kept.
-                If AFCH.DGV(1, i).Value = "" Then AFCHedit_addone(i)
+                If CStr(AFCH.DGV(1, i).Value) = "" Then AFCHedit_addone(i) Else AFCH.DGV(1, i).Value = TBRXfreq.Text
             Else
                 NativeWindowMethods.ShowCenteredMsgBox(C3_Setting.LocalizedStrings(1425, C3_Setting.LanguageIndex), +6)
             End If
@@ -168,6 +169,7 @@ Public Class AFCHedit
         If Forminit Then Exit Sub
         S = TBRXfreq.Text
         If TBRXfreq.Text = "" Then Exit Sub
+        AFCH.DGV(2, CurrentRowIndex).Value = TBTXfreq.Text
     End Sub
 
     '

@@ -17,6 +17,8 @@ Module D_OBJinit
             .Column5.Items.Add(LocalizedStrings(1415, L))
             .Column5.Items.Add(LocalizedStrings(1416, L))
             .Column6.Items.Clear()
+            ' Same order as CBwn: 1411 wide at 0, 1412 narrow at 1.
+            .Column6.Items.Add(LocalizedStrings(1411, L))
             .Column6.Items.Add(LocalizedStrings(1412, L))
             .Column7.Items.Clear()
             .Column7.Items.Add(LocalizedStrings(1424, L))

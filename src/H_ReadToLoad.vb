@@ -47,6 +47,7 @@ Module H_ReadToLoad
         Dim m As Byte
 
         Dim ptt As Byte
+        Forminit = True
         With AFCH
 
             For A As Object = 1 To CHnum
@@ -127,8 +128,8 @@ RT:
                 findex = findex \ 8
                 DATAstr = .Column5.Items(findex)
                 .DGV.Item(5, mr).Value = DATAstr
-                'Wide
-                .DGV.Item(6, mr).Value = .Column6.Items(0)
+                'Narrow
+                .DGV.Item(6, mr).Value = .Column6.Items(1)
                 'Power
                 .DGV.Item(7, mr).Value = .Column7.Items((m And 16) \ 16)
                 findex = m And 2
@@ -145,6 +146,7 @@ LL:
             Next
 
         End With
+        Forminit = False
     End Sub
 
     Public Function WdToString(ByVal L As Integer, ByVal P1 As Integer, ByVal P2 As Integer) As String

@@ -98,7 +98,8 @@ Module M_Setting_LangChanged
             ' dialogs.
             .Column5.Items(0) = LocalizedStrings(1415, t)
             .Column5.Items(1) = LocalizedStrings(1416, t)
-            .Column6.Items(0) = LocalizedStrings(1412, t)
+            .Column6.Items(0) = LocalizedStrings(1411, t)
+            .Column6.Items(1) = LocalizedStrings(1412, t)
             ' Columns 7, 8 and 9 all use the same id pair, 1424 at index 0 and 1401 at index 1.
             .Column7.Items(0) = LocalizedStrings(1424, t)
             .Column7.Items(1) = LocalizedStrings(1401, t)

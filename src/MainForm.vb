@@ -164,7 +164,7 @@ Public Class MainForm
 
     Private Sub CHeditStripButton_Click(sender As Object, e As EventArgs) Handles CHeditStripButton.Click, ChannelMenuItem.Click, CHeditStripButton2.Click
         ' The title is set again on every open, so it follows the current language.
-        AFCHedit.Text = LangStr(1132)
+        AFCHedit.Text = LangStr(1452)
         AFCHedit.ShowDialog()
     End Sub
 

@@ -20,7 +20,10 @@ Module TestMain
                     Passed += 1
                     Console.WriteLine("PASS " & T.Name & "." & M.Name)
                 Catch ex As Exception
-                    Dim E As Exception = If(ex.InnerException, ex)
+                    Dim E As Exception = ex
+                    Do While E.InnerException IsNot Nothing
+                        E = E.InnerException
+                    Loop
                     Console.WriteLine("FAIL " & T.Name & "." & M.Name & ": " & E.Message)
                     Console.WriteLine(E.StackTrace)
                 End Try
