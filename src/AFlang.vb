@@ -53,4 +53,9 @@ Public Class AFlang
         Me.Close()
     End Sub
 
+    ' Closing without OK (Cancel, F4, the close box) puts the selection, and so LangFlag, back.
+    Private Sub AFlang_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        LangSelect.SelectedIndex = LanguageIndex
+    End Sub
+
 End Class

@@ -216,7 +216,7 @@ Module C3_Setting
         Catch ex As Exception
             SetLang(1) = "Comport = 1"
         End Try
-        For i As Integer = 0 To FileLong - 2
+        For i As Integer = 0 To FileLong - 1
             outFile.WriteLine(SetLang(i))
             outFile.Flush()
         Next

@@ -137,7 +137,7 @@ Module G_AFfunctionAsetup
                 WD(10, 46) = 0
             End If
             .ComboBox9.Enabled = .CheckBox1.Checked
-            .CheckBox2.Checked = .CheckBox1.Checked
+            .CheckBox2.Enabled = .CheckBox1.Checked
         End With
     End Sub
 

@@ -45,9 +45,9 @@ Module Z_uart
                 cc = portNames(i).ToString
                 If cc.Length > 3 Then
                     ' Keeps the text after the first three characters, so "COM12" gives "12".
-                    ' Names are expected in the form COMn.
+                    ' Names are expected in the form COMn; another name (/dev/ttyS0) reads as 0.
                     lcc = Mid(cc, 4, cc.Length - 3)
-                    N2 = CInt(lcc)
+                    N2 = Val(lcc)
                     ' Ports numbered 200 or higher are not listed. Index 0 may be filled, but the
                     ' next loop starts at 1 and skips it.
                     If N2 < 200 Then CList(N2) = lcc
