@@ -154,8 +154,8 @@ Public Class AFCHedit
                 Panelcheck.Enabled = True
                 '
                 i = UPCHno.Value - 1
-                ' Defaults are written only when the row had no RX frequency, so settings of an
-                ' existing channel are kept.
+                ' Defaults are written only when the row had no RX frequency; an existing channel
+                ' keeps its settings and takes just the new RX.
                 If CStr(AFCH.DGV(1, i).Value) = "" Then AFCHedit_addone(i) Else AFCH.DGV(1, i).Value = TBRXfreq.Text
             Else
                 NativeWindowMethods.ShowCenteredMsgBox(C3_Setting.LocalizedStrings(1425, C3_Setting.LanguageIndex), +6)
