@@ -1,15 +1,26 @@
 Module RadioTests
     ' socat's pty pair (the program opens ./COM3, the stand-in ./radio) and the radio stand-in.
     Private Radio As New List(Of Process)
+    Private Said As New Concurrent.ConcurrentQueue(Of String)    'what the stand-in printed
 
     Private Sub StartRadio(Image As String)
         Radio.Add(Process.Start("socat", "pty,link=COM3,raw,echo=0 pty,link=radio,raw,echo=0"))
+        WaitFor(Function() IO.File.Exists("radio"), "the pty pair")
+        Said = New Concurrent.ConcurrentQueue(Of String)
+        Dim P As New Process With {.StartInfo = New ProcessStartInfo("mono", "RadioStandIn.exe radio " & Image) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler P.OutputDataReceived, Sub(S, E) If E.Data IsNot Nothing Then Said.Enqueue(E.Data)
+        P.Start()
+        P.BeginOutputReadLine()
+        Radio.Add(P)
+        WaitFor(Function() Said.Any(Function(L) L.StartsWith("radio on")), "the radio stand-in")
+    End Sub
+
+    Private Sub WaitFor(Done As Func(Of Boolean), What As String)
         Dim T As Date = Now
-        Do Until IO.File.Exists("radio") Or (Now - T).TotalSeconds > 5
+        Do Until Done()
+            Check((Now - T).TotalSeconds < 20, What & " in time")
             Threading.Thread.Sleep(50)
         Loop
-        Radio.Add(Process.Start("mono", "RadioStandIn.exe radio " & Image))
-        Threading.Thread.Sleep(1500)
     End Sub
 
     Private Sub StopRadio()
@@ -62,7 +73,7 @@ Module RadioTests
         StartRadio(Image)
         Try
             RunDialog(AddressOf WriteWT, Sub() AnswerMsg(Function() AFMsg.Button1))
-            Threading.Thread.Sleep(500)
+            WaitFor(Function() Said.Any(Function(L) L.StartsWith("wrote")), "the written image")
         Finally
             StopRadio()
         End Try
