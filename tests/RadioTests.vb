@@ -24,6 +24,7 @@ Module RadioTests
     End Sub
 
     Private Sub StopRadio()
+        Radio.Reverse()    ' the stand-in first, then its pty pair
         For Each P In Radio
             If Not P.HasExited Then P.Kill()
             P.WaitForExit()

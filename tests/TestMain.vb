@@ -30,8 +30,13 @@ Module TestMain
             Next
         Next
         Console.WriteLine(Passed & " passed, " & (Count - Passed) & " failed")
-        Return If(Count = Passed, 0, 1)
+        Console.Out.Flush()
+        ' Ends at once: at shutdown Mono's finalizers of the hidden forms can throw.
+        ExitNow(If(Count = Passed, 0, 1))
+        Return 1
     End Function
+
+    Declare Sub ExitNow Lib "libc" Alias "_exit" (ByVal Code As Integer)
 
     Sub Check(Ok As Boolean, What As String)
         If Not Ok Then Throw New Exception(What)

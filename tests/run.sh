@@ -9,4 +9,4 @@ cp ../src/Setting.ini ../src/*.dat out/
 rm -f out/LRT.log
 cd out
 export MONO_CONFIG=$(bash ../../stubs/mono-config.sh) MONO_IOMAP=all MONO_WINFORMS_XIM_STYLE=disabled
-xvfb-run -a sh -c 'openbox >/dev/null 2>&1 & sleep 1; mono BF480.Tests.exe "$@"' sh "$@"
+timeout 1200 xvfb-run -a sh -c 'openbox >/dev/null 2>&1 & sleep 1; mono BF480.Tests.exe "$@"' sh "$@"
