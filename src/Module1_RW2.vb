@@ -30,7 +30,7 @@ Module RW2_write
             End If
         End If
 aaa:
-        If Not Runcode Then
+        If Not Runcode Or RunNG Then
             FormMsgBox(LangStr(1432), 21, LocalizedStrings(1421, LanguageIndex), 600, 160)
             COMclose() '关闭串口
         End If

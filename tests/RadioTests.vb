@@ -3,9 +3,13 @@ Module RadioTests
     Private Radio As New List(Of Process)
     Private Said As New Concurrent.ConcurrentQueue(Of String)    'what the stand-in printed
 
-    Private Sub StartRadio(Image As String)
+    Private Sub StartCable()
         Radio.Add(Process.Start("socat", "pty,link=COM3,raw,echo=0 pty,link=radio,raw,echo=0"))
         WaitFor(Function() IO.File.Exists("radio"), "the pty pair")
+    End Sub
+
+    Private Sub StartRadio(Image As String)
+        StartCable()
         Said = New Concurrent.ConcurrentQueue(Of String)
         Dim P As New Process With {.StartInfo = New ProcessStartInfo("mono", "RadioStandIn.exe radio " & Image) With {.UseShellExecute = False, .RedirectStandardOutput = True}}
         AddHandler P.OutputDataReceived, Sub(S, E) If E.Data IsNot Nothing Then Said.Enqueue(E.Data)
@@ -99,6 +103,18 @@ Module RadioTests
         RunDialog(AddressOf ReadWT, Sub() AnswerMsg(Pick))
         Same(LangStr(1419), Shown, "message")
         Same(2, Times, "boxes shown")
+        Check(Not ReadWriteForm.Visible, "Cancel closes the dialog")
+    End Sub
+
+    ' The cable on the port but no radio answering: message 1421, Cancel closes the dialog.
+    Public Sub WriteWithNoRadioAnsweringFails()
+        StartCable()
+        Try
+            RunDialog(AddressOf WriteWT, Sub() AnswerMsg(Function() AFMsg.BNcancel4))
+        Finally
+            StopRadio()
+        End Try
+        Same(LangStr(1421), Shown, "message")
         Check(Not ReadWriteForm.Visible, "Cancel closes the dialog")
     End Sub
 End Module
