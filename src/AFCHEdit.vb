@@ -11,8 +11,8 @@ Public Class AFCHedit
     Private Sub AFCHedit_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         Dim TBRXf As String
         Me.Show()
-        ' Activated fires each time the dialog regains focus, so the edited row snaps back to the
-        ' grid's current cell and replaces any row picked with UPCHno.
+        ' Activated fires each time the dialog regains focus and reloads the grid's current row;
+        ' UPCHno moves the grid's current cell, so a channel picked there stays.
         CurrentRowIndex = AFCH.DGV.CurrentCell.RowIndex
         Dim Dx = AFCH.DGV.CurrentCell.ColumnIndex
         TBRXf = AFCH.DGV(1, CurrentRowIndex).Value
@@ -70,6 +70,7 @@ Public Class AFCHedit
         CurrentRowIndex = UPCHno.Value - 1
         i1 = CurrentRowIndex
         Try
+            AFCH.DGV.CurrentCell = AFCH.DGV(1, CurrentRowIndex)
             S = AFCH.DGV(1, CurrentRowIndex).Value
             ' A row with no RX frequency is treated as unused and clears the form instead of
             ' loading it.
@@ -113,8 +114,8 @@ Public Class AFCHedit
         TBRXfreq.Text = ""
         CBdecode.SelectedIndex = -1
         CBencode.SelectedIndex = -1
-        CBwn.SelectedValue = -1
-        CBTXpower.SelectedValue = -1
+        CBwn.SelectedIndex = -1
+        CBTXpower.SelectedIndex = -1
         CKscanadd.Checked = False
         CKbeatshift.Checked = False
         CKbusylockout.Checked = False

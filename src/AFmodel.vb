@@ -1,5 +1,7 @@
 Public Class AFmodel
+    Private OldFreqBand, OldBandP As Integer    'FreqBand and BandP as the dialog opened
     Private Sub AModel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        OldFreqBand = FreqBand : OldBandP = BandP
 
         ' First load picks index 0 with Forminit raised, so the change handler skips; CBfreq is
         ' filled once here instead.
@@ -42,13 +44,14 @@ Public Class AFmodel
     End Sub
 
     ''' <summary>
-    ''' Change handlers already wrote FreqBand and BandP; OK and Cancel both just close.
+    ''' Change handlers already wrote FreqBand and BandP; OK keeps them, Cancel puts the old ones back.
     ''' </summary>
     Private Sub BNok_Click(sender As Object, e As EventArgs) Handles OkButton.Click
         Me.Close()
     End Sub
 
     Private Sub BNcancel_Click(sender As Object, e As EventArgs) Handles BNcancel.Click
+        FreqBand = OldFreqBand : BandP = OldBandP
         Me.Close()
     End Sub
 

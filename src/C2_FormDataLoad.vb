@@ -24,7 +24,7 @@ Module C2_FormDataLoad
                 Try
                     WD(i, Z - 1) = CByte(Val("&H" + S3))
                 Catch ex As Exception
-                    WD(i, Z) = &HFF
+                    WD(i, Z - 1) = &HFF
                     Runcode = False
                 End Try
             Next i

@@ -119,9 +119,8 @@ Module C3_Setting
             ElseIf Mid(Replace(SetLang(n), " ", ""), 1, 9).ToLower = "radioname" Then
                 loc0 = InStr(DataFQ, "[")
                 Loc1 = InStr(DataFQ, "]")
-                ' This needs a bracketed part. Without "[" and "]", both positions are 0, the
-                ' length becomes negative and Mid throws.
-                DatFirstName1 = Mid(DataFQ, loc0 + 1, Loc1 - loc0 - 1)
+                ' The bracketed part; without "[" and "]" both positions are 0 and it is "".
+                DatFirstName1 = Mid(DataFQ, loc0 + 1, Math.Max(0, Loc1 - loc0 - 1))
                 DatFirstName = Mid(DataFQ, 11, Len(DataFQ) - 10).ToUpper    ' 設定個別機種
 
             ElseIf Mid(DataFQ, 1, 7).ToLower = "comport" Then

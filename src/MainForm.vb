@@ -189,9 +189,8 @@ Public Class MainForm
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        ' "hh" is a 12-hour clock with no AM/PM, so 14:05:09 shows as 02:05:09. Timer1 ticks every
-        ' 1000 ms.
-        TimeStatusLabel.Text = DateTime.Now.ToString("hh:mm:ss")
+        ' "HH" is a 24-hour clock, so 14:05:09 shows as 14:05:09. Timer1 ticks every 1000 ms.
+        TimeStatusLabel.Text = DateTime.Now.ToString("HH:mm:ss")
     End Sub
     '控件按键， 作为快捷键使用
     Private Sub MainForm_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

@@ -34,7 +34,7 @@ aaa:
             FormMsgBox(LangStr(1432), 21, LocalizedStrings(1421, LanguageIndex), 600, 160)
             COMclose() '关闭串口
         End If
-        Return Runcode
+        Return False
     End Function
 
     Function WriteWTdata(disp As Boolean) As Boolean
@@ -169,15 +169,15 @@ Module RW_Connect
             Try
                 ' The order is: handshake frame expecting 06, then 02 expecting 8 bytes of model
                 ' information, then 06 expecting 06. Each success advances the progress bar once.
-                If Not SC_Send.SCsend1(SC_Command.HandshakeCommand, SC_Command.HandshakeCommandLength, WTRT, 300, 1, "06") Then Runss = "握手命令失败 " & SC_Send.ReceivedText : GoTo aaa
+                If Not SC_Send.SCsend1(SC_Command.HandshakeCommand, SC_Command.HandshakeCommandLength, WTRT, 300, 1, "06") Then Runss = "握手命令失败 " & SC_Send.ReceivedText : Runcode = False : GoTo aaa
                 AppendStatusLine(True, "握手 >> " & SC_Send.SentText & "  << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
                 ReadWriteForm.PG.Value += 1
-                If Not SC_Send.SCsend1(SC_Command.StartCommand, 1, WTRT, 100, 8, "") Then Runss = "02 返回失败" & SC_Send.ReceivedText : GoTo aaa
+                If Not SC_Send.SCsend1(SC_Command.StartCommand, 1, WTRT, 100, 8, "") Then Runss = "02 返回失败" & SC_Send.ReceivedText : Runcode = False : GoTo aaa
                 AppendStatusLine(True, "02   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
                 ReadWriteForm.PG.Value += 1
                 ModelInfomation = SC_Send.ReceivedText
                 ModeType = SC_Send.ReceivedBytes(5)
-                If Not SC_Send.SCsend1(SC_Command.AckCommand, 1, WTRT, 100, 1, "06") Then Runss = "06 返回失败 " & SC_Send.ReceivedText : GoTo aaa
+                If Not SC_Send.SCsend1(SC_Command.AckCommand, 1, WTRT, 100, 1, "06") Then Runss = "06 返回失败 " & SC_Send.ReceivedText : Runcode = False : GoTo aaa
                 AppendStatusLine(True, "06   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
                 ReadWriteForm.PG.Value += 1
             Catch ex As Exception

@@ -24,6 +24,7 @@ Module NativeWindowMethods
 
     Public Delegate Function WinProc1(ByVal lMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public hHook As Integer
+    Private HookProc As WinProc1 = AddressOf WinProc2    'kept here so the collector leaves the hook's delegate alive
 
     ''' <summary>
     ''' CBT hook callback. On HCBT_ACTIVATE, wParam is the window being activated. It is centred on
@@ -59,7 +60,7 @@ Module NativeWindowMethods
         dwThreadID = GetCurrentThreadId()
         ' The hook must be in place on this thread before MsgBox creates its window. hHook is kept
         ' so WinProc2 can remove it.
-        hHook = SetWindowsHookEx(WhCbt, AddressOf WinProc2, hMod, dwThreadID)
+        hHook = SetWindowsHookEx(WhCbt, HookProc, hMod, dwThreadID)
         Result = MsgBox(sA, B)
         ShowCenteredMsgBox = CInt(Result)
     End Function

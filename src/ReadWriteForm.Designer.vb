@@ -61,6 +61,7 @@ Partial Class ReadWriteForm
         Me.Controls.Add(Me.BNcancel)
         Me.Controls.Add(Me.BNok)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.KeyPreview = True
         Me.Name = "ReadWriteForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Form2"

@@ -40,6 +40,16 @@ Module ChannelTests
         ReadToLoad()
         Same("450.5", AFCH.DGV(1, 1).Value, "RX read back")
         Same("D023N", AFCH.DGV(3, 1).Value, "decode tone read back")
+        ' Ctrl+X in a cell being edited is no menu shortcut: it does not ask to exit.
+        Shown = ""
+        Dim Answer As Timer = AnswerMsg(Function() AFMsg.NoButton)
+        AFCH.DGV.CurrentCell = AFCH.DGV(1, 2)
+        AFCH.DGV.BeginEdit(True)
+        Dim Box As Control = AFCH.DGV.EditingControl
+        Box.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {Message.Create(Box.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero), Keys.Control Or Keys.X})
+        Answer.Stop()
+        AFCH.DGV.CancelEdit()
+        Same("", Shown, "no exit question")
     End Sub
 
     Public Sub DialogChangeReachesSavedFileAndReadsBack()
@@ -62,7 +72,13 @@ Module ChannelTests
                         Same(Decode, AFCHedit.CBdecode.SelectedIndex, "decode tone read back")
                         Same(9, AFCHedit.CBencode.SelectedIndex, "encode tone read back")
                         Same(0, AFCHedit.CBwn.SelectedIndex, "wide read back")
+                        ' A channel picked with the spinner stays picked when the dialog is activated again.
+                        AFCHedit.UPCHno.Value = 4
+                        AFCHedit.GetType().GetMethod("AFCHedit_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(AFCHedit, {AFCHedit, EventArgs.Empty})
+                        EnterIn(AFCHedit.TBRXfreq, "453.5")
                     End Sub)
+        Same("453.5", AFCH.DGV(1, 3).Value, "RX of the channel picked with the spinner")
+        Same("451.25", AFCH.DGV(1, 1).Value, "RX of the channel the dialog opened on")
     End Sub
 
     Public Sub DialogFrequencyOutOfRangeShowsMessage()

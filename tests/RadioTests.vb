@@ -106,8 +106,11 @@ Module RadioTests
         Check(Not ReadWriteForm.Visible, "Cancel closes the dialog")
     End Sub
 
-    ' The cable on the port but no radio answering: message 1421, Cancel closes the dialog.
+    ' The cable on the port but no radio answering: message 1421, Cancel closes the dialog, and
+    ' the table is not reloaded (that would set Wide back to Narrow).
     Public Sub WriteWithNoRadioAnsweringFails()
+        MainForm.NewToolStripMenuItem.PerformClick()
+        AFCH.DGV(6, 1).Value = AFCH.Column6.Items(0)
         StartCable()
         Try
             RunDialog(AddressOf WriteWT, Sub() AnswerMsg(Function() AFMsg.BNcancel4))
@@ -116,5 +119,6 @@ Module RadioTests
         End Try
         Same(LangStr(1421), Shown, "message")
         Check(Not ReadWriteForm.Visible, "Cancel closes the dialog")
+        Same(AFCH.Column6.Items(0), AFCH.DGV(6, 1).Value, "the table as it was")
     End Sub
 End Module

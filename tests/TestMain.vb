@@ -72,9 +72,9 @@ Module Answers
 
     ''' <summary>
     ''' Once the form that Find returns is visible, keeps its text and runs Act on it. The modal
-    ''' loop of the box keeps the timer ticking.
+    ''' loop of the box keeps the timer ticking. Stopping the timer it returns calls it off.
     ''' </summary>
-    Sub WhenShown(Find As Func(Of Form), Act As Action(Of Form))
+    Function WhenShown(Find As Func(Of Form), Act As Action(Of Form)) As Timer
         Dim T As New Timer With {.Interval = 100}
         AddHandler T.Tick, Sub()
                                Dim F As Form = Find()
@@ -83,17 +83,18 @@ Module Answers
                                Act(F)
                            End Sub
         T.Start()
-    End Sub
+        Return T
+    End Function
 
     ''' <summary>
     ''' Answers the next AFMsg with the button that Pick names.
     ''' </summary>
-    Sub AnswerMsg(Pick As Func(Of Button))
-        WhenShown(Function() AFMsg, Sub(F)
-                                        Shown = AFMsg.Label1.Text
-                                        Pick().PerformClick()
-                                    End Sub)
-    End Sub
+    Function AnswerMsg(Pick As Func(Of Button)) As Timer
+        Return WhenShown(Function() AFMsg, Sub(F)
+                                               Shown = AFMsg.Label1.Text
+                                               Pick().PerformClick()
+                                           End Sub)
+    End Function
 
     ''' <summary>
     ''' Closes the next MsgBox (Mono's MessageBoxForm) and keeps its message.
