@@ -20,9 +20,14 @@ Module ChannelTests
         MainForm.CHeditStripButton2.PerformClick()
     End Sub
 
+    ' Calls Target's non-public method Name, as the event or key that runs it would.
+    Private Sub CallInside(Target As Object, Name As String, ParamArray Args() As Object)
+        Target.GetType().GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, Args)
+    End Sub
+
     Private Sub EnterIn(Box As TextBox, Text As String)
         Box.Text = Text
-        AFCHedit.GetType().GetMethod(Box.Name & "_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(AFCHedit, {Box, New KeyPressEventArgs(Chr(13))})
+        CallInside(AFCHedit, Box.Name & "_KeyPress", Box, New KeyPressEventArgs(Chr(13)))
     End Sub
 
     Public Sub TableChangeReachesSavedFile()
@@ -46,7 +51,7 @@ Module ChannelTests
         AFCH.DGV.CurrentCell = AFCH.DGV(1, 2)
         AFCH.DGV.BeginEdit(True)
         Dim Box As Control = AFCH.DGV.EditingControl
-        Box.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Box, {Message.Create(Box.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero), Keys.Control Or Keys.X})
+        CallInside(Box, "ProcessCmdKey", Message.Create(Box.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero), Keys.Control Or Keys.X)
         Answer.Stop()
         AFCH.DGV.CancelEdit()
         Same("", Shown, "no exit question")
@@ -74,7 +79,7 @@ Module ChannelTests
                         Same(0, AFCHedit.CBwn.SelectedIndex, "wide read back")
                         ' A channel picked with the spinner stays picked when the dialog is activated again.
                         AFCHedit.UPCHno.Value = 4
-                        AFCHedit.GetType().GetMethod("AFCHedit_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(AFCHedit, {AFCHedit, EventArgs.Empty})
+                        CallInside(AFCHedit, "AFCHedit_Activated", AFCHedit, EventArgs.Empty)
                         EnterIn(AFCHedit.TBRXfreq, "453.5")
                     End Sub)
         Same("453.5", AFCH.DGV(1, 3).Value, "RX of the channel picked with the spinner")
