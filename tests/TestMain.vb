@@ -71,15 +71,25 @@ Module Answers
     Public Shown As String    'what the answered box said
 
     ''' <summary>
-    ''' Once the form that Find returns is visible, keeps its text and runs Act on it. The modal
-    ''' loop of the box keeps the timer ticking. Stopping the timer it returns calls it off.
+    ''' Once the form that Find returns is visible, runs Act on it: a tick later, when its modal
+    ''' loop runs, and once it is activated (the program's forms do their work in Activated) or a
+    ''' second has passed. The modal loop keeps the timer ticking. Stopping the timer it returns
+    ''' calls it off.
     ''' </summary>
     Function WhenShown(Find As Func(Of Form), Act As Action(Of Form)) As Timer
         Dim T As New Timer With {.Interval = 100}
+        Dim Waiting As Form = Find()
+        Dim Activated As Boolean = Waiting Is Nothing
+        Dim OnActivated As EventHandler = Sub() Activated = True
+        If Waiting IsNot Nothing Then AddHandler Waiting.Activated, OnActivated
+        Dim Ticks As Integer
         AddHandler T.Tick, Sub()
                                Dim F As Form = Find()
                                If F Is Nothing OrElse Not F.Visible Then Exit Sub
+                               Ticks += 1
+                               If Ticks < 2 OrElse (Not Activated AndAlso Ticks < 10) Then Exit Sub
                                T.Stop()
+                               If Waiting IsNot Nothing Then RemoveHandler Waiting.Activated, OnActivated
                                Act(F)
                            End Sub
         T.Start()
