@@ -8,8 +8,7 @@ Public Class AFcom
     End Sub
 
     Private Sub COMSelect_KeyDown(sender As Object, e As KeyEventArgs) Handles COMSelect.KeyDown
-        ' KeyCode 115 is Keys.F4.
-        If e.KeyCode = 115 Then Me.Close() '//F4返回主畫面
+        If e.KeyCode = Keys.F4 Then Me.Close() '//F4返回主畫面
     End Sub
 
     Private Sub COMSelect_SelectedIndexChanged(sender As Object, e As EventArgs) Handles COMSelect.SelectedIndexChanged

@@ -175,7 +175,7 @@ LL:
                 For b As Integer = 2 To .DGV.Columns.Count - 1 Step 1
                     .DGV.Item(b, a).Value = ""
                     .DGV.Item(b, a).ReadOnly = True
-                    .DGV.Rows(a).Cells(b).Style.BackColor = Color.Gainsboro
+                    .DGV.Rows(a).Cells(b).Style.BackColor = AFCH_DataEmpty_backcolor
                 Next
             Next
             Forminit = False

@@ -25,7 +25,7 @@ Public Class ReadWriteForm
 
 
     Private Sub ReadWriteForm_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = 115 Then Me.Close()
+        If e.KeyCode = Keys.F4 Then Me.Close()
     End Sub
     Private Sub BNok_Click(sender As Object, e As EventArgs) Handles BNok.Click
         Try

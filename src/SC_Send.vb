@@ -6,7 +6,7 @@ Module SC_Send
     ''' to the port here, and the result is RRcheck as the last exchange left it.
     ''' </summary>
     Function SCsendU(U As Integer, N As Integer, DT As Long, TTN As Integer, RN As Integer, Checkss As String) As Boolean
-        For N1 As Integer = 0 To 11
+        For N1 As Integer = 0 To CLn - 1
             WriteBuffer(N1) = WriteBuf(U, N1)
         Next N1
         SCsendU = RRcheck
