@@ -9,13 +9,10 @@ Public Class AFCHedit
 
     End Sub
     Private Sub AFCHedit_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
-        Dim TBRXf As String
         Me.Show()
         ' Activated fires each time the dialog regains focus and reloads the grid's current row;
         ' UPCHno moves the grid's current cell, so a channel picked there stays.
         CurrentRowIndex = AFCH.DGV.CurrentCell.RowIndex
-        Dim Dx = AFCH.DGV.CurrentCell.ColumnIndex
-        TBRXf = AFCH.DGV(1, CurrentRowIndex).Value
         Try
             DGV_GetdataToCHedit(CurrentRowIndex)                    'show data in text box
             Forminit = False
@@ -46,7 +43,6 @@ Public Class AFCHedit
                 UPCHno.Value = P + 1
                 CBdecode.SelectedIndex = CtcssValueAt(4, (P + 1) * 2)   'Decode inite
                 CBencode.SelectedIndex = CtcssValueAt(6, (P + 1) * 2)   'encode inite
-                Dim LS1 As String = AFCH.DGV(6, P).Value
                 If AFCH.DGV(6, P).Value = C3_Setting.LocalizedStrings(1411, C3_Setting.LanguageIndex) Then
                     CBwn.SelectedIndex = 0
                 Else
@@ -64,11 +60,10 @@ Public Class AFCHedit
 
     '-----
     Private Sub UPCHno_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles UPCHno.ValueChanged
-        Dim i1, i2, i3 As Integer, S$
+        Dim S$
         If Forminit Then Exit Sub
         ' Channel numbers 1 to 16 map to grid rows 0 to 15.
         CurrentRowIndex = UPCHno.Value - 1
-        i1 = CurrentRowIndex
         Try
             AFCH.DGV.CurrentCell = AFCH.DGV(1, CurrentRowIndex)
             S = AFCH.DGV(1, CurrentRowIndex).Value
@@ -129,14 +124,12 @@ Public Class AFCHedit
     End Sub
     '----- 
     Private Sub TBRXfreq_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TBRXfreq.TextChanged
-        Dim S$
         If Forminit Then Exit Sub
-        S = TBRXfreq.Text
         If TBRXfreq.Text = "" Then Exit Sub
     End Sub
     '
     Private Sub TBRXfreq_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TBRXfreq.KeyPress
-        Dim Dx, Dy As Double, i0, i1, I2, i As Integer
+        Dim Dx As Double, i As Integer
         e.KeyChar = KeyPressMHz(e.KeyChar, TBRXfreq.Text)
         If Asc(e.KeyChar) = Keys.Enter Then
             Dim S$
@@ -166,9 +159,7 @@ Public Class AFCHedit
     End Sub
     '-----
     Private Sub TBTXfreq_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TBTXfreq.TextChanged
-        Dim S$
         If Forminit Then Exit Sub
-        S = TBRXfreq.Text
         If TBRXfreq.Text = "" Then Exit Sub
         AFCH.DGV(2, CurrentRowIndex).Value = TBTXfreq.Text
     End Sub

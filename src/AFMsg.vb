@@ -9,7 +9,7 @@ Public Class AFMsg
         ' localized Yes/No captions and focus are applied only on the first activation.
         Select Case MMsgBox.MsgKey
             Case Is = 1
-                Dim rr As Boolean = BNyes.Focus
+                BNyes.Focus()
                 BNyes.Text = C3_Setting.LocalizedStrings(1436, C3_Setting.LanguageIndex)
                 NoButton.Text = C3_Setting.LocalizedStrings(1437, C3_Setting.LanguageIndex)
         End Select
@@ -20,7 +20,7 @@ Public Class AFMsg
     End Sub
 
     Private Sub AFMsg_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        Dim rr As Boolean = Label1.Focus                    'set focus here before closing.
+        Label1.Focus()                    'set focus here before closing.
     End Sub
 
     Private Sub AFMsg_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed

@@ -59,7 +59,7 @@ Public Class AFcom
                 End If
             Next
         End If
-        Dim focused As Boolean = Me.COMSelect.Focus()
+        COMSelect.Focus()
     End Sub
 
     Private Sub LBcomlist_Click(sender As Object, e As EventArgs) Handles LBcomlist.Click

@@ -4,8 +4,7 @@ Public Class AFlang
     End Sub
 
     Private Sub AFlang_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
-        Dim Z As Boolean
-        Z = LangSelect.Focus
+        LangSelect.Focus()
     End Sub
 
     Private Sub AFlang_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown

@@ -13,8 +13,7 @@ Public Class AFmodel
         Else
             Call CBfreq_Updata(CBmodel.SelectedIndex)
         End If
-        Dim Z As Boolean
-        Z = OkButton.Focus
+        OkButton.Focus()
     End Sub
 
     Private Sub CBmodel_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBmodel.SelectedIndexChanged

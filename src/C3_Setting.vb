@@ -181,8 +181,6 @@ Module C3_Setting
                 CHMAX = Val(Mid(SdataSerial, 9, Len(SdataSerial) - 8))
             End If
             ' 設定碼
-            Dim SDAT As String
-            SDAT = Mid(Replace(SetLang(n), " ", ""), 1, 13).ToLower
             If Mid(Replace(SetLang(n), " ", ""), 1, 13).ToLower = "communication" Then
                 ' Takes up to 21 characters starting right after "communication=", at position 15.
                 HANDSRT = Mid(SdataSerial, 15, 21)

@@ -6,7 +6,6 @@ Module F_OpenFile
     ''' </summary>
     Public WD(100, 1000) As Byte
     Public Sub File_Opena()
-        Dim Spath$
         With MainForm.OFD
             .FileName = ""
             If PathLoad <> "" Then
@@ -22,7 +21,6 @@ Module F_OpenFile
             If .ShowDialog() <> DialogResult.OK Then
                 Exit Sub
             End If
-            Spath = .FileName
             File_Open1(.FileName)
         End With
     End Sub
@@ -36,16 +34,13 @@ Module F_OpenFile
                 ShowCenteredMsgBox(LangStr(1219), MsgBoxStyle.Critical)
                 Return False
             End If
-            Dim Z%, j%, S1$, S2$
-            Dim B1 As Byte
+            Dim Z%, j%, S1$
 
             For Z = 1 To DATn - 1
                 S1 = Replace(DAT(Z), " ", "")
 
                 ' Reads CLn bytes per line. Missing digits convert to 0.
                 For j = 0 To CLn - 1
-                    S2 = Mid(S1, 2 * j + 1, 2)
-                    B1 = Val("&H" & S2)
                     WD(j, Z - 1) = Val("&H" & Mid(S1, 2 * j + 1, 2))
                 Next
             Next Z
@@ -69,9 +64,6 @@ Module F_OpenFile
             ' CLn are forced to FF.
             If WD(4, CCH) = &HFF And WD(5, CCH) = &HFF And WD(6, CCH) = &HFF And WD(7, CCH) = &HFF Then
                 WD_setvalue(CCH, 8, CLn, &HFF)
-                Dim Cuse As Boolean
-                Cuse = True
-
                 WD_setvalue(CCH, 4, CLn, &HFF)
             End If
         Next i

@@ -43,10 +43,8 @@ Module H_ReadToLoad
         Dim findex As Integer
         Dim FRx As Double
         Dim DATAstr As String
-        Dim tt As String
         Dim m As Byte
 
-        Dim ptt As Byte
         Forminit = True
         With AFCH
 
@@ -66,8 +64,6 @@ Module H_ReadToLoad
                 ' Flag byte: bit 3 selects Column5, bit 4 Column7, bit 1 Column8 and bit 0
                 ' Column9. For example, 19h sets bits 0, 3 and 4.
                 m = WD(8, CHdatas + 1)
-                ptt = m And 16
-                tt = 1
                 .DGV.Rows(mr).Cells(0).Style.BackColor = AFCH_ChannelNo_backcolor
                 ' Receive data that is all F or all 0 marks an empty channel. Its cells are
                 ' blanked and locked, and the rest of the channel is skipped.

@@ -8,8 +8,6 @@ Module M_Setting_Freq
     Sub PopulateVhfFrequencies()
         Dim FQset As ComboBox = AFmodel.CBfreq
 
-        Dim I As Integer
-        I = FQset.SelectedIndex
         FQset.Items.Clear()
         FQset.Items.Add("136 - 150MHz")
         FQset.Items.Add("136 - 174MHz")
@@ -35,8 +33,6 @@ Module M_Setting_Freq
     ''' </summary>
     Sub FreqUHF()
         Dim FQset As ComboBox = AFmodel.CBfreq
-        Dim I As Integer
-        I = FQset.SelectedIndex
         FQset.Items.Clear()
         FQset.Items.Add("350 - 370MHz")
         FQset.Items.Add("350 - 390MHz")

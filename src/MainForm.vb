@@ -95,11 +95,9 @@ Public Class MainForm
     End Sub
 
     Private Sub ToolBarToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolBarToolStripMenuItem.Click
-        Dim temp As Boolean
-        temp = ToolBarToolStripMenuItem.Checked
         ' With CheckOnClick set, Checked has already flipped when Click fires, so it holds the new
         ' state.
-        ToolBar_visible(temp)
+        ToolBar_visible(ToolBarToolStripMenuItem.Checked)
     End Sub
 
     Private Sub StatusBarToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StatusBarToolStripMenuItem.Click
@@ -117,7 +115,6 @@ Public Class MainForm
         CHeditStripButton2.Visible = b
         ToolStripSeparator6.Visible = b
         ToolStripREAD.Visible = b
-        ToolStripWRITE.Visible = b
         ToolStripWRITE.Visible = b
 
         HelpToolStripButton.Visible = b

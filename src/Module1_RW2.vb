@@ -39,10 +39,7 @@ aaa:
 
     Function WriteWTdata(disp As Boolean) As Boolean
         Dim ddd(CLn) As Byte
-        Dim WWss, RRss As String
         For jj As Integer = 0 To WriteBuffn - 1
-            WWss = ""
-            RRss = ""
             Try
                 For i As Integer = 0 To CLn
                     ddd(i) = WD(i, jj)
@@ -50,8 +47,6 @@ aaa:
                 ' Each block must be answered by exactly one byte, 06. Any other count stops the
                 ' loop at this block.
                 If Not SC_Send.SCsend1(ddd, CLn, 1, 50, 1, "06") Then Runcode = False
-                WWss = SC_Send.SentText
-                RRss = SC_Send.ReceivedText
                 If Not SC_Send.ReceivedCount = 1 Then Runcode = False
                 If Not Runcode Then
                     If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
@@ -102,7 +97,6 @@ Module RW2_read
                 Runcode = RW_Connect.Disconnect() '挂断产品连接
                 System.Windows.Forms.Application.DoEvents()
                 FormMsgBox(LocalizedStrings(1432, LanguageIndex), 2, LangStr(1418), 300, 160)
-                Dim key As Integer = MsgKey
                 Return True
             End If
         End If
@@ -115,10 +109,7 @@ Module RW2_read
 
     Public Function ReadWTdata(disp As Boolean) As Boolean
         Dim ddd(3) As Byte
-        Dim WWss, RRss As String
         For jj As Integer = 0 To WriteBuffn - 1
-            WWss = ""
-            RRss = ""
             Try
                 For iii As Integer = 0 To 3
                     ddd(iii) = ReadAddr(jj, iii)
@@ -126,8 +117,6 @@ Module RW2_read
                 ' The request is 4 bytes (&H52, address, length 8). The reply must be exactly 12
                 ' bytes, and the data is copied from index 4 on.
                 If Not SC_Send.SCsend1(ddd, 4, 1, 50, 12, "") Then Runcode = False
-                WWss = SC_Send.SentText
-                RRss = SC_Send.ReceivedText
                 If Not SC_Send.ReceivedCount = 12 Then Runcode = False
                 If Not Runcode Then
                     If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
@@ -222,11 +211,9 @@ Module RW_SendStart
         Dim TXbb(0) As Byte
         Dim TXbbb(0) As Byte
         Dim TXbbbb(0) As Byte
-        Dim TA(3) As Byte
         Dim t As Long
         SendInProgress = True
         SendStart = True
-        Dim SS As String = ""
         For i = 0 To 6
             TXb(i) = WriteBuf(1, i)
         Next i
@@ -326,11 +313,11 @@ Module SC_Command
         Dim t As String
         ' The handshake frame is 0x02 followed by one byte per character of Handsk, so a
         ' 7-character Handsk gives 8 bytes.
-        Dim kk As Integer = (Handsk.Length)
+        Dim kk As Integer = Handsk.Length
         ReDim HandshakeCommand(kk)
         HandshakeCommand(0) = 2
         For i As Integer = 1 To kk
-            t = (Mid(Handsk, i, 1))
+            t = Mid(Handsk, i, 1)
             HandshakeCommand(i) = Asc(t)
         Next
         HandshakeCommandLength = kk + 1

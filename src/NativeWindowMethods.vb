@@ -55,14 +55,12 @@ Module NativeWindowMethods
     ''' </summary>
     Public Function ShowCenteredMsgBox(sA As String, B As Integer) As Integer
         Dim hMod As Integer, dwThreadID As Integer
-        Dim Result As Integer
         hMod = GetWindowLong(MainForm.Handle, GWL_HINSTANCE)
         dwThreadID = GetCurrentThreadId()
         ' The hook must be in place on this thread before MsgBox creates its window. hHook is kept
         ' so WinProc2 can remove it.
         hHook = SetWindowsHookEx(WhCbt, HookProc, hMod, dwThreadID)
-        Result = MsgBox(sA, B)
-        ShowCenteredMsgBox = CInt(Result)
+        ShowCenteredMsgBox = MsgBox(sA, B)
     End Function
 
 End Module

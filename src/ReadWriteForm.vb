@@ -20,7 +20,7 @@ Public Class ReadWriteForm
         If Me.Text = LangStr(1133) Then
 
         End If
-        Dim focused As Boolean = BNok.Focus()
+        BNok.Focus()
     End Sub
 
 

@@ -9,7 +9,7 @@ Module Z_sub
         End If
         Dim t1 As DateTime = DateTime.Now()
         ' One millisecond is 10,000 ticks, so 100 ms gives 1,000,000 ticks.
-        Dim intv As Long = CLng(Interval * 10000)
+        Dim intv As Long = Interval * 10000
         Do While DateTime.Now.Ticks - t1.Ticks < intv
             System.Windows.Forms.Application.DoEvents()
         Loop
