@@ -72,10 +72,6 @@ Module M_Setting_LangChanged
             .ViewMenu.Text = LocalizedStrings(1118, t)
             .ToolBarToolStripMenuItem.Text = LocalizedStrings(1119, t)
             .StatusBarToolStripMenuItem.Text = LocalizedStrings(1120, t)
-            With AFlang
-                .LangSelect.Items(0) = LocalizedStrings(1402, t)    ' Chinese
-                .LangSelect.Items(1) = LocalizedStrings(1403, t)    ' "English"
-            End With
             .HelpMenu.Text = LocalizedStrings(1116, t)
             .HelptopicsMenuItem.Text = LocalizedStrings(1117, t)
             .AboutMenuItem.Text = LocalizedStrings(1115, t)
