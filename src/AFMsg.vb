@@ -42,7 +42,7 @@ Public Class AFMsg
             Case Keys.Y
                 BNyes_Click(sender, e)
             Case Keys.N
-                BNno_Click(sender, e)
+                NoButton_Click(sender, e)
         End Select
     End Sub
 
@@ -55,13 +55,13 @@ Public Class AFMsg
     ''' <summary>
     ''' Only N is handled here; Y has no effect while No has focus.
     ''' </summary>
-    Private Sub BNno_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NoButton.KeyDown
+    Private Sub NoButton_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NoButton.KeyDown
         If e.KeyCode = Keys.N Then
-            BNno_Click(sender, e)
+            NoButton_Click(sender, e)
         End If
     End Sub
 
-    Private Sub BNno_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoButton.Click
+    Private Sub NoButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoButton.Click
         FormMsgBoxbuttoncode = 2
         MMsgBox.MsgKey = 2
         Me.Close()
@@ -76,7 +76,7 @@ Public Class AFMsg
 
     End Sub
 
-    Private Sub BNyes4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RetryButton.Click
+    Private Sub RetryButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RetryButton.Click
         FormMsgBoxbuttoncode = 5
         MMsgBox.MsgKey = 5
         Me.Close()

@@ -29,7 +29,7 @@ Public Class AFcom
             MainForm.StatusLabel4.Text = COMSelect.Text
             ' Drops the first three characters, e.g. "COM12" gives "12". Text shorter than three
             ' characters throws, and the empty Catch leaves the dialog open.
-            SaveCompotr = Mid(S, 4, Len(S) - 3)
+            SaveComport = Mid(S, 4, Len(S) - 3)
             Language_set2()
             AppendStatusLine(True, "回存Setting.ini , Comport=" & COMSelect.Text, 0, False)
             Me.Close()
@@ -45,7 +45,7 @@ Public Class AFcom
     Private Sub AFcom_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         Get_PortName()
         Dim i%, Reselect%
-        ' Runs on every activation and preselects the entry that matches the port shown in TSS4.
+        ' Runs on every activation and preselects the entry that matches the port shown in StatusLabel4.
         Reselect = COMSelect.Items.Count
         If Reselect > 0 Then
             For i = 0 To Reselect - 1

@@ -31,7 +31,7 @@ Public Class AFlang
         End Select
     End Sub
 
-    Private Sub BNok_Click(sender As Object, e As EventArgs) Handles OkButton.Click
+    Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
         ' The selection is read again here, so OK applies it even when the change handler skipped
         ' it. With no selection LangFlag keeps its previous value.
         If LangSelect.SelectedIndex = Language.ChineseL Then

@@ -1,6 +1,6 @@
 Public Class AFmodel
     Private OldFreqBand, OldBandP As Integer    'FreqBand and BandP as the dialog opened
-    Private Sub AModel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub AFmodel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         OldFreqBand = FreqBand : OldBandP = BandP
 
         ' First load picks index 0 with Forminit raised, so the change handler skips; CBfreq is
@@ -35,7 +35,7 @@ Public Class AFmodel
 
         Select Case K
             Case FreqBandSeries.UHF
-                FreqUHF()
+                PopulateUhfFrequencies()
             Case FreqBandSeries.VHF
                 PopulateVhfFrequencies()
         End Select
@@ -45,7 +45,7 @@ Public Class AFmodel
     ''' <summary>
     ''' Change handlers already wrote FreqBand and BandP; OK keeps them, Cancel puts the old ones back.
     ''' </summary>
-    Private Sub BNok_Click(sender As Object, e As EventArgs) Handles OkButton.Click
+    Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
         Me.Close()
     End Sub
 

@@ -8,7 +8,7 @@ Module AppState
     Public Runss As String = ""   '失敗說明
     ' True while code fills controls, so change handlers skip writing the same values back.
     Public Forminit As Boolean
-    Public Tnow9 As Long          '送出命令的時間
+    Public SendTick As Long       '送出命令的時間
     Public RRW() As Byte          '收到的位元組
 
     Public Const CLn As Integer = 12    '一行資料位元組數 (W, 位址高, 位址低, 08, 8 個資料)
@@ -48,7 +48,7 @@ Module AppState
     ''' <summary>
     ''' Keeps PathLoad in LRT.log as its "Path = " line.
     ''' </summary>
-    Sub LOADPATHL1()
+    Sub SavePathLoad()
         IO.File.WriteAllText(Application.StartupPath + "\LRT.log", "Path = " & PathLoad & vbCrLf)
     End Sub
 End Module

@@ -22,7 +22,7 @@ Module C3_Setting
     Public HANDSRT As String '設定通訊字串
     Public DatFirstName As String ' 設定讀到Dat檔第一行
     Public DatFirstName1 As String ' 設定讀到Dat檔第一行
-    Public SaveCompotr As String ' 記錄PC的通訊 COMXX
+    Public SaveComport As String ' 記錄PC的通訊 COMXX
 #Region "多國語系用"
     Public SetL0ng(100) As String    ' 用SetLang 整理出
     Public PathLong As Short
@@ -126,9 +126,9 @@ Module C3_Setting
             ElseIf Mid(DataFQ, 1, 7).ToLower = "comport" Then
                 ' Takes the text after "comport=". For example, "comport=3" gives "3" and sets the
                 ' port to "COM3".
-                SaveCompotr = Mid(DataFQ, 9, Len(DataFQ) - 8)
-                MainForm.StatusLabel4.Text = "COM" & SaveCompotr
-                MainForm.SerialPort1.PortName = "COM" & SaveCompotr
+                SaveComport = Mid(DataFQ, 9, Len(DataFQ) - 8)
+                MainForm.StatusLabel4.Text = "COM" & SaveComport
+                MainForm.SerialPort1.PortName = "COM" & SaveComport
             End If
         Next
 

@@ -13,7 +13,7 @@ Module F_SaveFile
 
                     File_Save(.SFD.FileName)
                     PathLoad = .SFD.FileName
-                    LOADPATHL1()
+                    SavePathLoad()
 
                 Catch
                 End Try

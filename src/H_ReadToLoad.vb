@@ -76,7 +76,7 @@ Module H_ReadToLoad
                         .DGV.Item(dl, mr).ReadOnly = True
                         .DGV.Rows(mr).Cells(dl).Style.BackColor = AFCH_DataEmpty_backcolor
                     Next
-                    GoTo LL
+                    GoTo NextChannel
                 End If
 
 
@@ -95,7 +95,7 @@ Module H_ReadToLoad
                 If OF_T <> "FFFFFFFF" And OF_T <> "00000000" And OF_T <> "FFFFFF" And OF_T <> "000000" Then
                 Else
                     .DGV.Item(2, mr).Value = ""
-                    GoTo RT
+                    GoTo Tones
                 End If
                 FRx = CDbl(OF_T) / 100000
                 If FreqRangeCheck(FRx) = False Then
@@ -103,9 +103,9 @@ Module H_ReadToLoad
                 End If
                 DATAstr = Format(FRx, "000.00000")
                 .DGV.Item(2, mr).Value = DATAstr
-RT:
+Tones:
                 If .DGV.Item(1, mr).Value = Nothing Then
-                    GoTo LL
+                    GoTo NextChannel
 
                 End If
 
@@ -136,7 +136,7 @@ RT:
                 DATAstr = .Column9.Items(findex)
                 .DGV.Item(9, mr).Value = DATAstr
 
-LL:
+NextChannel:
 
 
             Next

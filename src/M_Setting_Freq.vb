@@ -31,7 +31,7 @@ Module M_Setting_Freq
     ''' <summary>
     ''' Same layout as the VHF list, with 8 ranges in slots 0 to 7.
     ''' </summary>
-    Sub FreqUHF()
+    Sub PopulateUhfFrequencies()
         Dim FQset As ComboBox = AFmodel.CBfreq
         FQset.Items.Clear()
         FQset.Items.Add("350 - 370MHz")

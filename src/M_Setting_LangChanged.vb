@@ -42,7 +42,7 @@ Module M_Setting_LangChanged
             .CHeditStripButton2.ToolTipText = LocalizedStrings(1452, t)
             .EditMenu.Text = LocalizedStrings(1134, t)
             .ChannelMenuItem.Text = LocalizedStrings(1135, t)
-            .BathChannelMenuItem.Text = LocalizedStrings(1136, t)
+            .BatchChannelMenuItem.Text = LocalizedStrings(1136, t)
             .FunctionMenuItem.Text = LocalizedStrings(1137, t)
             .ReadMenuItem.Text = LocalizedStrings(1110, t)
             .WriteMenuItem.Text = LocalizedStrings(1111, t)

@@ -11,7 +11,7 @@ Module M_Setting_Save
         Else
             SettingLines(0) = "Language = English"    ' 文字
         End If
-        SettingLines(1) = "Comport = " & SaveCompotr
+        SettingLines(1) = "Comport = " & SaveComport
         For i As Integer = 0 To FileLong - 1
             outFile.WriteLine(SettingLines(i))
             outFile.Flush()

@@ -37,7 +37,7 @@ Partial Class MainForm
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditMenu = New System.Windows.Forms.ToolStripMenuItem()
         Me.ChannelMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BathChannelMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BatchChannelMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
         Me.FunctionMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToneMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -183,7 +183,7 @@ Partial Class MainForm
         '
         'EditMenu
         '
-        Me.EditMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ChannelMenuItem, Me.BathChannelMenuItem, Me.ToolStripSeparator7, Me.FunctionMenuItem, Me.ToneMenuItem})
+        Me.EditMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ChannelMenuItem, Me.BatchChannelMenuItem, Me.ToolStripSeparator7, Me.FunctionMenuItem, Me.ToneMenuItem})
         Me.EditMenu.Name = "EditMenu"
         Me.EditMenu.Size = New System.Drawing.Size(58, 20)
         Me.EditMenu.Text = "编辑(&E)"
@@ -197,14 +197,14 @@ Partial Class MainForm
         Me.ChannelMenuItem.Size = New System.Drawing.Size(187, 22)
         Me.ChannelMenuItem.Text = "信道编辑(&C)"
         '
-        'BathChannelMenuItem
+        'BatchChannelMenuItem
         '
-        Me.BathChannelMenuItem.Enabled = False
-        Me.BathChannelMenuItem.ImageTransparentColor = System.Drawing.Color.Black
-        Me.BathChannelMenuItem.Name = "BathChannelMenuItem"
-        Me.BathChannelMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F10
-        Me.BathChannelMenuItem.Size = New System.Drawing.Size(187, 22)
-        Me.BathChannelMenuItem.Text = "批量编辑信道(&P)"
+        Me.BatchChannelMenuItem.Enabled = False
+        Me.BatchChannelMenuItem.ImageTransparentColor = System.Drawing.Color.Black
+        Me.BatchChannelMenuItem.Name = "BatchChannelMenuItem"
+        Me.BatchChannelMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F10
+        Me.BatchChannelMenuItem.Size = New System.Drawing.Size(187, 22)
+        Me.BatchChannelMenuItem.Text = "批量编辑信道(&P)"
         '
         'ToolStripSeparator7
         '
@@ -596,7 +596,7 @@ Partial Class MainForm
     Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents EditMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ChannelMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BathChannelMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BatchChannelMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FunctionMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewMenu As System.Windows.Forms.ToolStripMenuItem

@@ -38,7 +38,7 @@ Public Class MainForm
 
     End Sub
     '退出菜单
-    Private Sub ExitToolsStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
         ' Close raises the Closing event, so the menu exit gets the same prompts as the title-bar
         ' button.
         Me.Close()
@@ -65,10 +65,7 @@ Public Class MainForm
 
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handler is wired to the batch channel menu item.
-    ''' </summary>
-    Private Sub PasteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BathChannelMenuItem.Click
+    Private Sub BatchChannelMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BatchChannelMenuItem.Click
         AFCHbatch.ShowDialog()
     End Sub
 

@@ -19,7 +19,7 @@ Module RW2_write
         Runcode = RW_Connect.Connect() '连接产品
         If RunNG = 0 Then
             RunNG = Not WriteWTdata(True)
-            If RunNG Then GoTo aaa
+            If RunNG Then GoTo Failed
             If Runcode Then
                 ReadWriteForm.PG.Value = ReadWriteForm.PG.Maximum
                 Runcode = RW_Connect.Disconnect() '挂断产品连接
@@ -29,7 +29,7 @@ Module RW2_write
                 Return True
             End If
         End If
-aaa:
+Failed:
         If Not Runcode Or RunNG Then
             FormMsgBox(LangStr(1432), 21, LocalizedStrings(1421, LanguageIndex), 600, 160)
             COMclose() '关闭串口
@@ -38,21 +38,21 @@ aaa:
     End Function
 
     Function WriteWTdata(disp As Boolean) As Boolean
-        Dim ddd(CLn) As Byte
+        Dim Frame(CLn) As Byte
         For jj As Integer = 0 To WriteBuffn - 1
             Try
                 For i As Integer = 0 To CLn
-                    ddd(i) = WD(i, jj)
+                    Frame(i) = WD(i, jj)
                 Next
                 ' Each block must be answered by exactly one byte, 06. Any other count stops the
                 ' loop at this block.
-                If Not SC_Send.SCsend1(ddd, CLn, 1, 50, 1, "06") Then Runcode = False
+                If Not SC_Send.SCsend1(Frame, CLn, 1, 50, 1, "06") Then Runcode = False
                 If Not SC_Send.ReceivedCount = 1 Then Runcode = False
                 If Not Runcode Then
-                    If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
+                    If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, SendTick, False)
                     Return False
                 End If
-                If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
+                If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, SendTick, False)
                 ' One progress step per block, added to the three steps taken by Connect.
                 ReadWriteForm.PG.Value += 1
             Catch ex As Exception
@@ -108,24 +108,24 @@ Module RW2_read
     End Function
 
     Public Function ReadWTdata(disp As Boolean) As Boolean
-        Dim ddd(3) As Byte
+        Dim Frame(3) As Byte
         For jj As Integer = 0 To WriteBuffn - 1
             Try
                 For iii As Integer = 0 To 3
-                    ddd(iii) = ReadAddr(jj, iii)
+                    Frame(iii) = ReadAddr(jj, iii)
                 Next
                 ' The request is 4 bytes (&H52, address, length 8). The reply must be exactly 12
                 ' bytes, and the data is copied from index 4 on.
-                If Not SC_Send.SCsend1(ddd, 4, 1, 50, 12, "") Then Runcode = False
+                If Not SC_Send.SCsend1(Frame, 4, 1, 50, 12, "") Then Runcode = False
                 If Not SC_Send.ReceivedCount = 12 Then Runcode = False
                 If Not Runcode Then
-                    If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
+                    If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, SendTick, False)
                     Return False
                 End If
                 For j As Integer = 4 To CDp
                     WD(j, jj) = ReceivedBytes(j)
                 Next
-                If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, Tnow9, False)
+                If disp Then Z_disp.AppendStatusLine(Runcode, ">>" & SC_Send.SentText & " ,<<" & SC_Send.ReceivedText, SendTick, False)
                 ReadWriteForm.PG.Value += 1
                 ' Each block is acknowledged with 06 and must get 06 back before the next request
                 ' is sent.
@@ -145,7 +145,7 @@ Module RW_Connect
 
     Public MSCOMMFlag As Boolean
     Public ReceivedType As Integer
-    Public ModelInfomation As String
+    Public ModelInformation As String
     Public ModeType As Byte
 
     Public Function Connect() As Boolean
@@ -158,25 +158,25 @@ Module RW_Connect
             Try
                 ' The order is: handshake frame expecting 06, then 02 expecting 8 bytes of model
                 ' information, then 06 expecting 06. Each success advances the progress bar once.
-                If Not SC_Send.SCsend1(SC_Command.HandshakeCommand, SC_Command.HandshakeCommandLength, WTRT, 300, 1, "06") Then Runss = "握手命令失败 " & SC_Send.ReceivedText : Runcode = False : GoTo aaa
-                AppendStatusLine(True, "握手 >> " & SC_Send.SentText & "  << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
+                If Not SC_Send.SCsend1(SC_Command.HandshakeCommand, SC_Command.HandshakeCommandLength, WTRT, 300, 1, "06") Then Runss = "握手命令失败 " & SC_Send.ReceivedText : Runcode = False : GoTo Failed
+                AppendStatusLine(True, "握手 >> " & SC_Send.SentText & "  << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, SendTick, False) '测试通讯成功
                 ReadWriteForm.PG.Value += 1
-                If Not SC_Send.SCsend1(SC_Command.StartCommand, 1, WTRT, 100, 8, "") Then Runss = "02 返回失败" & SC_Send.ReceivedText : Runcode = False : GoTo aaa
-                AppendStatusLine(True, "02   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
+                If Not SC_Send.SCsend1(SC_Command.StartCommand, 1, WTRT, 100, 8, "") Then Runss = "02 返回失败" & SC_Send.ReceivedText : Runcode = False : GoTo Failed
+                AppendStatusLine(True, "02   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, SendTick, False) '测试通讯成功
                 ReadWriteForm.PG.Value += 1
-                ModelInfomation = SC_Send.ReceivedText
+                ModelInformation = SC_Send.ReceivedText
                 ModeType = SC_Send.ReceivedBytes(5)
-                If Not SC_Send.SCsend1(SC_Command.AckCommand, 1, WTRT, 100, 1, "06") Then Runss = "06 返回失败 " & SC_Send.ReceivedText : Runcode = False : GoTo aaa
-                AppendStatusLine(True, "06   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, Tnow9, False) '测试通讯成功
+                If Not SC_Send.SCsend1(SC_Command.AckCommand, 1, WTRT, 100, 1, "06") Then Runss = "06 返回失败 " & SC_Send.ReceivedText : Runcode = False : GoTo Failed
+                AppendStatusLine(True, "06   << " & SC_Send.ReceivedText & "  T" & SC_Send.ElapsedPolls, SendTick, False) '测试通讯成功
                 ReadWriteForm.PG.Value += 1
             Catch ex As Exception
                 Runcode = False
             End Try
 
-aaa:
+Failed:
             If Not Runcode Then
                 RunNG = True
-                AppendStatusLine(Runcode, Runss, Tnow9, DebugFilesave)
+                AppendStatusLine(Runcode, Runss, SendTick, DebugFilesave)
                 Disconnect() '挂断产品连接
             End If
 
@@ -192,7 +192,7 @@ aaa:
             Runcode = False
         End Try
         If Not Runcode Then Runss = ">>45 返回失败  <<" & SC_Send.ReceivedText & "  ,T" & SC_Send.ElapsedPolls
-        AppendStatusLine(True, Runss, Tnow9, DebugFilesave)
+        AppendStatusLine(True, Runss, SendTick, DebugFilesave)
         ' The port is always closed and True is always returned, so the outcome of the 45 reply
         ' appears only in the log. The shared Runcode is reset as well.
         COMclose() '关闭串口
@@ -265,7 +265,7 @@ Module RW_SendStart
                     ReDim RRW(ReceivedCount - 1)
                     MainForm.SerialPort1.Read(RRW, 0, ReceivedCount)
                     ii = UBound(RRW)
-                    If RRW(0) = 6 Then SendStart = True Else SendStart = False : GoTo aaa
+                    If RRW(0) = 6 Then SendStart = True Else SendStart = False : GoTo Failed
                     Try
                         .DiscardOutBuffer()
                         .DiscardInBuffer()
@@ -275,7 +275,7 @@ Module RW_SendStart
                             t += 1
                             ReceivedCount = .BytesToRead
                         Loop Until t > TIMEREAD Or ReceivedCount = 6
-                        If t > TIMEREAD Then SendStart = False : GoTo aaa
+                        If t > TIMEREAD Then SendStart = False : GoTo Failed
                         RRW = Nothing
                         ReDim RRW(ReceivedCount - 1)
                         .Read(RRW, 0, ReceivedCount)
@@ -289,7 +289,7 @@ Module RW_SendStart
                     End Try
                 End If
             End If
-aaa:
+Failed:
         End With
     End Function
 End Module

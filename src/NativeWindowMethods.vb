@@ -4,7 +4,7 @@ Module NativeWindowMethods
     Public Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
     Public Declare Function GetCurrentThreadId Lib "kernel32" () As Integer
 
-    Public Declare Function SetWindowsHookEx Lib "user32" Alias "SetWindowsHookExA" (ByVal idHook As Integer, ByVal lpfn As WinProc1, ByVal hmod As Integer, ByVal dwThreadId As Integer) As Integer
+    Public Declare Function SetWindowsHookEx Lib "user32" Alias "SetWindowsHookExA" (ByVal idHook As Integer, ByVal lpfn As CBTProc, ByVal hmod As Integer, ByVal dwThreadId As Integer) As Integer
     Public Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Integer, ByVal hWndInsertAfter As Integer, ByVal x As Integer, ByVal y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal wFlags As Integer) As Integer
     Public Declare Function GetWindowRect Lib "user32" (ByVal hwnd As Integer, ByRef lpRect As RECT) As Integer
 
@@ -22,15 +22,15 @@ Module NativeWindowMethods
         Dim Bottom As Integer
     End Structure
 
-    Public Delegate Function WinProc1(ByVal lMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Public Delegate Function CBTProc(ByVal lMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public hHook As Integer
-    Private HookProc As WinProc1 = AddressOf WinProc2    'kept here so the collector leaves the hook's delegate alive
+    Private HookProc As CBTProc = AddressOf CenterMsgBoxProc    'kept here so the collector leaves the hook's delegate alive
 
     ''' <summary>
     ''' CBT hook callback. On HCBT_ACTIVATE, wParam is the window being activated. It is centred on
     ''' MainForm, and then the hook is removed, so only the first activation is moved.
     ''' </summary>
-    Public Function WinProc2(ByVal lMsg As Integer, wParam As Integer, lParam As Integer) As Integer
+    Public Function CenterMsgBoxProc(ByVal lMsg As Integer, wParam As Integer, lParam As Integer) As Integer
         Dim rcMsgBox As RECT
         Dim rcThis As RECT
         Dim hwndMsgBox As Integer, X As Integer, Y As Integer
@@ -47,7 +47,7 @@ Module NativeWindowMethods
             Call UnhookWindowsHookEx(hHook)
         End If
         ' Returning 0 lets the activation go ahead.
-        WinProc2 = 0
+        CenterMsgBoxProc = 0
     End Function
 
     ''' <summary>
@@ -58,7 +58,7 @@ Module NativeWindowMethods
         hMod = GetWindowLong(MainForm.Handle, GWL_HINSTANCE)
         dwThreadID = GetCurrentThreadId()
         ' The hook must be in place on this thread before MsgBox creates its window. hHook is kept
-        ' so WinProc2 can remove it.
+        ' so CenterMsgBoxProc can remove it.
         hHook = SetWindowsHookEx(WhCbt, HookProc, hMod, dwThreadID)
         ShowCenteredMsgBox = MsgBox(sA, B)
     End Function

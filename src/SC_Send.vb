@@ -23,7 +23,7 @@ Module SC_Send
     Function SCsendTX(b() As Byte, N As Integer, DT As Long, TTN As Integer, RN As Integer, Checkss As String) As Boolean
         RRcheck = False
         With MainForm.SerialPort1
-            Tnow9 = My.Computer.Clock.TickCount
+            SendTick = My.Computer.Clock.TickCount
             Try
                 SentText = Array_string(b, 0, N - 1)
                 ' Clearing both buffers drops stale bytes, so the reply counted later belongs to
@@ -42,7 +42,7 @@ Module SC_Send
     Function SCsend1(b() As Byte, N As Integer, DT As Long, TTN As Integer, RN As Integer, Checkss As String) As Boolean
         RRcheck = False
         With MainForm.SerialPort1
-            Tnow9 = My.Computer.Clock.TickCount
+            SendTick = My.Computer.Clock.TickCount
             Try
                 SentText = Array_string(b, 0, N - 1)
                 .DiscardOutBuffer()

@@ -53,7 +53,7 @@ Module SettingsTests
         Finally
             MainForm.SerialPort1.PortName = "COM3"
             MainForm.StatusLabel4.Text = "COM3"
-            SaveCompotr = "3"
+            SaveComport = "3"
             Setting_save()
         End Try
     End Sub
