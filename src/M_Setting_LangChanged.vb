@@ -199,12 +199,11 @@ Module M_Setting_LangChanged
         End With
         '----------AFtone---簡碼   QT DT 顯示
         With AFTone
-            ' This passes LanguageIndex directly, which is the same value as t above.
-            .Text = LocalizedStrings(1439, LanguageIndex)
-            .ToneFF1.Text = LocalizedStrings(1431, LanguageIndex)
-            .ToneFF2.Text = LocalizedStrings(1431, LanguageIndex)
-            .ToneFF3.Text = LocalizedStrings(1431, LanguageIndex)
-            .CodeSync.Text = LocalizedStrings(1447, LanguageIndex)
+            .Text = LocalizedStrings(1439, t)
+            .ToneFF1.Text = LocalizedStrings(1431, t)
+            .ToneFF2.Text = LocalizedStrings(1431, t)
+            .ToneFF3.Text = LocalizedStrings(1431, t)
+            .CodeSync.Text = LocalizedStrings(1447, t)
         End With
     End Sub
 
