@@ -14,14 +14,10 @@ Module FileTests
         Return S.ToString()
     End Function
 
+    ' WD's rows as the program writes them to a .dat file.
     Private Function WDText() As String
-        Dim S As New Text.StringBuilder
-        For R As Integer = 0 To WriteBuffn - 1
-            For C As Integer = 0 To CLn - 1
-                S.Append(FormatHexByte(WD(C, R)))
-            Next
-        Next
-        Return S.ToString()
+        SaveDatachang(WD, 0, WriteBuffn - 1)
+        Return String.Join("|", DAT.Take(WriteBuffn))
     End Function
 
     ' A DataLoad.dat copy with channel 3's RX frequency changed to 450.12500.
